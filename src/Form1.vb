@@ -221,15 +221,9 @@ Public Class Form1
 
         ' The twelve label and text box pairs share a numeric suffix. The text box with the same
         ' number as the label reading "pathname" holds the path to open.
-        For Each ctrl As Control In Configuration.Controls
-            If TypeOf ctrl Is Label AndAlso ctrl.Name.ToLower.Equals(lblTextBeginning & number) Then
-                If ctrl.Text.ToLower.Equals("pathname") Then
-                    Exit For
-                Else
-                    number += 1
-                End If
-            End If
-        Next
+        Do While number <= 12 AndAlso Not Configuration.Controls(lblTextBeginning & number).Text.ToLower.Equals("pathname")
+            number += 1
+        Loop
 
         ' Only suffixes 1 to 12 exist on the page, so a higher number means no label matched.
         If number <= 12 Then
