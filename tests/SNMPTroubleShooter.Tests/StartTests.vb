@@ -1,3 +1,5 @@
+Imports Registry = Microsoft.Win32.Registry
+
 Public Class StartTests
     Private Const UninstallKey As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\SNMP Informant_is1"
     Private Const InstallationGuide As String = "SNMP Informant - Installation and Configuration Guide.pdf"
@@ -5,7 +7,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartShowsThisComputerAndTheInstallationFolderFromTheRegistry()
         Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "informant-start")
-        Using key = Global.Microsoft.Win32.Registry.LocalMachine.CreateSubKey(UninstallKey)
+        Using key = Registry.LocalMachine.CreateSubKey(UninstallKey)
             key.SetValue("InstallLocation", folder)
         End Using
         Try
@@ -15,7 +17,7 @@ Public Class StartTests
                 Assert.Equal({"Could not find the pdf located at " & folder & "\" & InstallationGuide}, dialogs.Shown)
             End Using
         Finally
-            Global.Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree(UninstallKey)
+            Registry.LocalMachine.DeleteSubKeyTree(UninstallKey)
         End Try
 
         Using form = Ui.Open(), dialogs As New Dialogs()
@@ -28,7 +30,7 @@ Public Class StartTests
     Public Sub GuidesAreLookedUpInTheInstallationFolderAndBesideTheProgram()
         Dim folder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "informant-guide")).FullName
         IO.File.WriteAllText(IO.Path.Combine(folder, InstallationGuide), "")
-        Using key = Global.Microsoft.Win32.Registry.LocalMachine.CreateSubKey(UninstallKey)
+        Using key = Registry.LocalMachine.CreateSubKey(UninstallKey)
             key.SetValue("InstallLocation", folder)
         End Using
         Try
@@ -43,7 +45,7 @@ Public Class StartTests
                 Assert.Equal({"Could not find the pdf located at " & Application.StartupPath & "\SNMP Informant - Registry Settings.pdf"}, dialogs.Shown)
             End Using
         Finally
-            Global.Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree(UninstallKey)
+            Registry.LocalMachine.DeleteSubKeyTree(UninstallKey)
         End Try
     End Sub
 
