@@ -2,6 +2,7 @@ Imports Registry = Microsoft.Win32.Registry
 
 Public Class ConfigurationTests
     Private Const ExchangeKey As String = "SOFTWARE\FENLANIX\Informant\exchange"
+    Private Const SnmpServiceKey As String = "SYSTEM\CurrentControlSet\Services\SNMP"
 
     Private Shared Function ChooseProvider(provider As String) As Form1
         Dim form = Ui.Connect()
@@ -72,7 +73,7 @@ Public Class ConfigurationTests
         Dim stopped = False, saving = True
         Dim watcher = Task.Run(Sub()
                                    Do While Threading.Volatile.Read(saving)
-                                       Using service = Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\SNMP")
+                                       Using service = Registry.LocalMachine.OpenSubKey(SnmpServiceKey)
                                            stopped = stopped OrElse service.GetValue("Status").Equals("Stopped")
                                        End Using
                                        Threading.Thread.Sleep(100)
@@ -82,7 +83,7 @@ Public Class ConfigurationTests
         Threading.Volatile.Write(saving, False)
         watcher.Wait()
         Assert.Equal("Configuration Complete!", form.lblStatus.Text)
-        Using service = Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\SNMP")
+        Using service = Registry.LocalMachine.OpenSubKey(SnmpServiceKey)
             Return stopped AndAlso service.GetValue("Status").Equals("Running")
         End Using
     End Function
