@@ -1,3 +1,6 @@
+Imports Directory = System.IO.Directory
+Imports File = System.IO.File
+Imports Path = System.IO.Path
 Imports Registry = Microsoft.Win32.Registry
 
 Public Class ConfigurationTests
@@ -90,26 +93,26 @@ Public Class ConfigurationTests
 
     <Fact>
     Public Sub OpenProviderDirectoryOpensTheFolderOfPathnameInExplorer()
-        Dim folder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "informant-explorer")).FullName
-        Dim recorded = IO.Path.Combine(folder, "explorer.args")
-        IO.File.Delete(recorded)
-        IO.File.WriteAllText(IO.Path.Combine(folder, "explorer.exe"), "#!/bin/sh" & vbLf & "printf '%s' ""$*"" > """ & recorded & """" & vbLf)
+        Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "informant-explorer")).FullName
+        Dim recorded = Path.Combine(folder, "explorer.args")
+        File.Delete(recorded)
+        File.WriteAllText(Path.Combine(folder, "explorer.exe"), "#!/bin/sh" & vbLf & "printf '%s' ""$*"" > """ & recorded & """" & vbLf)
         Process.Start("chmod", "+x " & folder & "/explorer.exe").WaitForExit()
-        Dim path = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", folder & ":" & path)
+        Dim searchPath = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", folder & ":" & searchPath)
         Try
             Using form = ChooseProvider("exchange")
                 form.btnOpenLogDirectory.PerformClick()
                 Dim waited = Stopwatch.StartNew()
-                Do Until IO.File.Exists(recorded) OrElse waited.Elapsed.TotalSeconds > 10
+                Do Until File.Exists(recorded) OrElse waited.Elapsed.TotalSeconds > 10
                     Threading.Thread.Sleep(100)
                 Loop
                 ' Mono hands explorer.exe its arguments as a shell would split them, so the single
                 ' backslashes of \\COMPUTER\C$ are dropped; the folder itself comes with slashes.
-                Assert.Equal("\" & Environment.MachineName & "C$/Program Files/SNMP Informant/Exchange", IO.File.ReadAllText(recorded))
+                Assert.Equal("\" & Environment.MachineName & "C$/Program Files/SNMP Informant/Exchange", File.ReadAllText(recorded))
             End Using
         Finally
-            Environment.SetEnvironmentVariable("PATH", path)
+            Environment.SetEnvironmentVariable("PATH", searchPath)
         End Try
     End Sub
 End Class

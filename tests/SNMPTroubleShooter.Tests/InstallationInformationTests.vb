@@ -1,6 +1,12 @@
+Imports File = System.IO.File
+Imports Path = System.IO.Path
+
 Public Class InstallationInformationTests
     <Fact>
     Public Sub ARowPerProviderWithItsLicenceVersionsAndDebugMode()
+        ' Install Date is the provider file's time, read over the administrative share.
+        Dim installed = New Date(2019, 3, 14)
+        File.SetLastWriteTime(Path.Combine(Environment.GetEnvironmentVariable("REMOTE_C_DRIVE"), "Program Files", "SNMP Informant", "Exchange", "exchange.dll"), installed)
         Using form = Ui.Connect()
             ' Rebuilt, not added to, each time the tab is selected.
             form.tabConfiguration.SelectedIndex = 1
@@ -11,6 +17,7 @@ Public Class InstallationInformationTests
             Dim standard = rows("standard"), exchange = rows("exchange"), storage = rows("storage")
             Assert.Equal("No License Required", standard(1).Text)
             Assert.Equal("EXC-20417-5589", exchange(1).Text)
+            Assert.Equal(installed.ToString("dd MMM, yyyy"), exchange(2).Text)
             Assert.Equal({"1.6.2", "1.6.2", "False"}, standard.Skip(3).Select(Function(cell) cell.Text))
             Assert.Equal({"2.1.0", "2.2.0", "True"}, exchange.Skip(3).Select(Function(cell) cell.Text))
             Assert.Equal({"1.0.3", "Can't Reach Web", "False"}, storage.Skip(3).Select(Function(cell) cell.Text))

@@ -1,3 +1,6 @@
+Imports Directory = System.IO.Directory
+Imports File = System.IO.File
+Imports Path = System.IO.Path
 Imports Registry = Microsoft.Win32.Registry
 
 Public Class StartTests
@@ -6,7 +9,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartShowsThisComputerAndTheInstallationFolderFromTheRegistry()
-        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "informant-start")
+        Dim folder = Path.Combine(Path.GetTempPath(), "informant-start")
         Using key = Registry.LocalMachine.CreateSubKey(UninstallKey)
             key.SetValue("InstallLocation", folder)
         End Using
@@ -28,8 +31,8 @@ Public Class StartTests
 
     <Fact>
     Public Sub GuidesAreLookedUpInTheInstallationFolderAndBesideTheProgram()
-        Dim folder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "informant-guide")).FullName
-        IO.File.WriteAllText(IO.Path.Combine(folder, InstallationGuide), "")
+        Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "informant-guide")).FullName
+        File.WriteAllText(Path.Combine(folder, InstallationGuide), "")
         Using key = Registry.LocalMachine.CreateSubKey(UninstallKey)
             key.SetValue("InstallLocation", folder)
         End Using
