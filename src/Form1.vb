@@ -125,7 +125,7 @@ Public Class Form1
 
         If txtComputerName.Text.Length > 0 Then
             If connectedToMacine Then
-                If IsNothing(cboInformantProvider.SelectedItem) Then
+                If IsNothing(cboInformantProvider.SelectedItem) OrElse cboInformantProvider.SelectedIndex = 0 Then
                     MsgBox("Please select a SNMP Informant Provider.")
                     Exit Sub
                 Else
@@ -154,7 +154,7 @@ Public Class Form1
 
                 ' Runs only after every value and the debug setting have been written, so the
                 ' restart comes after the full set of changes.
-                RetartRemoterService(txtComputerName.Text, snmpServiceName)
+                RetartRemoterService(txtComputerName.Text.Trim, snmpServiceName)
 
                 lblStatus.Text = "Configuration Complete!"
                 btnSaveRestartService.Enabled = True
@@ -245,7 +245,7 @@ Public Class Form1
                 ' Turns a local path on the remote machine into its administrative share. For
                 ' example, "C:\Logs\agent.log" becomes "C:\Logs" after GetDirectoryName, then
                 ' "\\PC01\C$\Logs".
-                pathname = "\\" & txtComputerName.Text & "\" & pathname.Replace(":", "$")
+                pathname = "\\" & txtComputerName.Text.Trim & "\" & pathname.Replace(":", "$")
                 System.Diagnostics.Process.Start("explorer.exe", pathname)
             Catch ex As Exception
                 MsgBox("There was an error open the file explorer in " & pathname & ". " & ex.Message)

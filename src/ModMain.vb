@@ -7,28 +7,30 @@ Module ModMain
         Dim registryKeyName As String
 
         Try
-            Dim rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenBaseKey(
-           Microsoft.Win32.RegistryHive.LocalMachine, Microsoft.Win32.RegistryView.Registry64)
-            registryKeyName = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\SNMP Informant_is1"
+            Using rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenBaseKey(
+               Microsoft.Win32.RegistryHive.LocalMachine, Microsoft.Win32.RegistryView.Registry64)
+                registryKeyName = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\SNMP Informant_is1"
 
-            Dim key As Microsoft.Win32.RegistryKey = rk.OpenSubKey(registryKeyName)
-            'Check to see if it was not the agent. 
-            If key Is Nothing Then
-                ' Tried only when the first uninstall key is missing; if neither exists the
-                ' default is returned.
-                registryKeyName = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\SNMP Informant Agent Standard Edition_is1"
-                key = rk.OpenSubKey(registryKeyName)
-
+                Dim key As Microsoft.Win32.RegistryKey = rk.OpenSubKey(registryKeyName)
+                'Check to see if it was not the agent. 
                 If key Is Nothing Then
+                    ' Tried only when the first uninstall key is missing; if neither exists the
+                    ' default is returned.
+                    registryKeyName = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\SNMP Informant Agent Standard Edition_is1"
+                    key = rk.OpenSubKey(registryKeyName)
+
+                    If key Is Nothing Then
+                        Return defaultValue
+                    End If
+                End If
+
+                regKeyValue = key.GetValue("InstallLocation")
+                key.Close()
+                ' An empty or absent InstallLocation falls back to the default as well.
+                If IsNothing(regKeyValue) OrElse regKeyValue.Length < 1 Then
                     Return defaultValue
                 End If
-            End If
-
-            regKeyValue = key.GetValue("InstallLocation")
-            ' An empty or absent InstallLocation falls back to the default as well.
-            If IsNothing(regKeyValue) OrElse regKeyValue.Length < 1 Then
-                Return defaultValue
-            End If
+            End Using
 
         Catch ex As Exception
             MsgBox("There was an error reading from the registry for the install information." & ex.Message)
@@ -44,14 +46,15 @@ Module ModMain
         Dim registryValue As String = ""
 
         Try
-            Dim rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, targetComputerName, Microsoft.Win32.RegistryView.Registry64)
-            Dim rKey As Microsoft.Win32.RegistryKey = rk.OpenSubKey(key)
+            Using rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, targetComputerName, Microsoft.Win32.RegistryView.Registry64),
+                  rKey As Microsoft.Win32.RegistryKey = rk.OpenSubKey(key)
 
-            If rKey Is Nothing Then
-                Return ""
-            End If
+                If rKey Is Nothing Then
+                    Return ""
+                End If
 
-            registryValue = rKey.GetValue(value)
+                registryValue = rKey.GetValue(value)
+            End Using
 
         Catch ioEx As IO.IOException
             MsgBox("There was an error checking the registry for " & targetComputerName & ". Verify the computer name is correct. " & ioEx.Message, MsgBoxStyle.Exclamation)
@@ -71,14 +74,15 @@ Module ModMain
         Dim subkeys(-1) As String
 
         Try
-            Dim rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, targetComputerName, Microsoft.Win32.RegistryView.Registry64)
-            Dim rKey As Microsoft.Win32.RegistryKey = rk.OpenSubKey(key)
+            Using rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, targetComputerName, Microsoft.Win32.RegistryView.Registry64),
+                  rKey As Microsoft.Win32.RegistryKey = rk.OpenSubKey(key)
 
-            If rKey Is Nothing Then
-                Return subkeys
-            End If
+                If rKey Is Nothing Then
+                    Return subkeys
+                End If
 
-            subkeys = rKey.GetSubKeyNames
+                subkeys = rKey.GetSubKeyNames
+            End Using
 
         Catch ex As Exception
             MsgBox("There was an error checking OS version for " & targetComputerName & ". " & ex.Message, MsgBoxStyle.Exclamation)
@@ -94,21 +98,22 @@ Module ModMain
         Dim configOptions As New SortedList(Of String, String)
 
         Try
-            Dim rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, computerName, Microsoft.Win32.RegistryView.Registry64)
-            Dim rKey As Microsoft.Win32.RegistryKey = rk.OpenSubKey(key)
+            Using rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, computerName, Microsoft.Win32.RegistryView.Registry64),
+                  rKey As Microsoft.Win32.RegistryKey = rk.OpenSubKey(key)
 
-            If rKey Is Nothing Then
-                Return configOptions
-            End If
-
-            Dim valueNames As String() = rKey.GetValueNames
-
-            For Each valueName In valueNames
-                ' The first value read under a given name is kept.
-                If Not configOptions.ContainsKey(valueName) Then
-                    configOptions.Add(valueName, rKey.GetValue(valueName).ToString)
+                If rKey Is Nothing Then
+                    Return configOptions
                 End If
-            Next
+
+                Dim valueNames As String() = rKey.GetValueNames
+
+                For Each valueName In valueNames
+                    ' The first value read under a given name is kept.
+                    If Not configOptions.ContainsKey(valueName) Then
+                        configOptions.Add(valueName, rKey.GetValue(valueName).ToString)
+                    End If
+                Next
+            End Using
 
         Catch ex As Exception
             MsgBox("There was an error getting the config options for " & key & " on " & computerName & ". " & ex.Message, MsgBoxStyle.Exclamation)
@@ -124,33 +129,34 @@ Module ModMain
                                                           ByRef serialNumber As String, ByRef installVersion As String, ByRef installDate As String, ByRef debugMode As String) As Boolean
 
         Try
-            Dim rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, computerName, Microsoft.Win32.RegistryView.Registry64)
-            Dim rKey As Microsoft.Win32.RegistryKey = rk.OpenSubKey(key)
+            Using rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, computerName, Microsoft.Win32.RegistryView.Registry64),
+                  rKey As Microsoft.Win32.RegistryKey = rk.OpenSubKey(key)
 
-            If rKey Is Nothing Then
-                Return False
-            End If
+                If rKey Is Nothing Then
+                    Return False
+                End If
 
-            installVersion = rKey.GetValue("Version")
-            serialNumber = rKey.GetValue("Serial Number")
-            ' Debug mode counts as on when either value is present, matching
-            ' RemoteRegistrySetDebugMode, which adds or removes both together.
-            If rKey.GetValueNames.Contains("SnmpLogLevel") Or rKey.GetValueNames.Contains("SnmpLogType") Then
-                debugMode = "True"
-            Else
-                debugMode = "False"
-            End If
+                installVersion = rKey.GetValue("Version")
+                serialNumber = rKey.GetValue("Serial Number")
+                ' Debug mode counts as on when either value is present, matching
+                ' RemoteRegistrySetDebugMode, which adds or removes both together.
+                If rKey.GetValueNames.Contains("SnmpLogLevel") Or rKey.GetValueNames.Contains("SnmpLogType") Then
+                    debugMode = "True"
+                Else
+                    debugMode = "False"
+                End If
 
-            Dim installFolder As String = rKey.GetValue("Pathname")
-            If installFolder.Trim.Length > 0 Then
-                ' The install date comes from the folder's creation time, read through the
-                ' administrative share, e.g. "C:\Agent" on host PC1 becomes "\\PC1\C$\Agent". Only
-                ' a C: path is mapped this way.
-                Dim installDateTime = IO.File.GetCreationTime("\\" & computerName & "\" & installFolder.Replace("C:", "C$"))
-                installDate = installDateTime.ToString("dd MMM, yyyy")
-            Else
-                installDate = "-"
-            End If
+                Dim installFolder As String = rKey.GetValue("Pathname")
+                If Not IsNothing(installFolder) AndAlso installFolder.Trim.Length > 0 Then
+                    ' The install date comes from the folder's creation time, read through the
+                    ' administrative share, e.g. "C:\Agent" on host PC1 becomes "\\PC1\C$\Agent". Only
+                    ' a C: path is mapped this way.
+                    Dim installDateTime = IO.File.GetCreationTime("\\" & computerName & "\" & installFolder.Replace("C:", "C$"))
+                    installDate = installDateTime.ToString("dd MMM, yyyy")
+                Else
+                    installDate = "-"
+                End If
+            End Using
 
         Catch ex As Exception
             MsgBox("There was an error checking information for " & key & " on " & computerName & ". " & ex.Message, MsgBoxStyle.Exclamation)
@@ -166,23 +172,24 @@ Module ModMain
     Public Function RemoteRegistryUpdateKey(computerName As String, keyName As String, valueName As String, value As String) As Boolean
 
         Try
-            Dim rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, computerName, Microsoft.Win32.RegistryView.Registry64)
-            Dim rKey As Microsoft.Win32.RegistryKey = rk.OpenSubKey(keyName, True)
+            Using rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, computerName, Microsoft.Win32.RegistryView.Registry64),
+                  rKey As Microsoft.Win32.RegistryKey = rk.OpenSubKey(keyName, True)
 
-            If rKey Is Nothing Then
-                MsgBox("The key " & keyName & " was not found on the machine " & computerName & ".")
-                Return False
-            End If
-
-            If rKey.GetValueNames.Contains(valueName) Then
-                ' Values are compared as objects; a DWord is read back as an Integer, so it never
-                ' equals the string and is always rewritten.
-                If Not rKey.GetValue(valueName).Equals(value) Then
-                    rKey.SetValue(valueName, value, rKey.GetValueKind(valueName))
+                If rKey Is Nothing Then
+                    MsgBox("The key " & keyName & " was not found on the machine " & computerName & ".")
+                    Return False
                 End If
-            Else
-                MsgBox("The value " & valueName & " does not exist for the key " & keyName & " on the computer " & computerName & ".")
-            End If
+
+                If rKey.GetValueNames.Contains(valueName) Then
+                    ' Values are compared as objects; a DWord is read back as an Integer, so it never
+                    ' equals the string and is always rewritten.
+                    If Not rKey.GetValue(valueName).Equals(value) Then
+                        rKey.SetValue(valueName, value, rKey.GetValueKind(valueName))
+                    End If
+                Else
+                    MsgBox("The value " & valueName & " does not exist for the key " & keyName & " on the computer " & computerName & ".")
+                End If
+            End Using
 
         Catch ex As Exception
             MsgBox("There was an error writing a value to key " & keyName & " on " & computerName & ". " & ex.Message)
@@ -199,36 +206,37 @@ Module ModMain
         Dim SnmpLogLevel As String = "SnmpLogLevel"
         Dim SnmpLogType As String = "SnmpLogType"
         Try
-            Dim rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, computerName, Microsoft.Win32.RegistryView.Registry64)
-            Dim rKey As Microsoft.Win32.RegistryKey = rk.OpenSubKey(keyName, True)
+            Using rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, computerName, Microsoft.Win32.RegistryView.Registry64),
+                  rKey As Microsoft.Win32.RegistryKey = rk.OpenSubKey(keyName, True)
 
-            If rKey Is Nothing Then
-                MsgBox("The key " & keyName & " was not found on the machine " & computerName & ".")
-                Return False
-            End If
-
-            If debugMode Then
-                ' Values that already exist are left unchanged, so a level set earlier is not
-                ' overwritten.
-                If Not rKey.GetValueNames.Contains(SnmpLogLevel) Then
-                    rKey.SetValue(SnmpLogLevel, logLevel, Microsoft.Win32.RegistryValueKind.DWord)
+                If rKey Is Nothing Then
+                    MsgBox("The key " & keyName & " was not found on the machine " & computerName & ".")
+                    Return False
                 End If
 
-                If Not rKey.GetValueNames.Contains(SnmpLogType) Then
-                    rKey.SetValue(SnmpLogType, logType, Microsoft.Win32.RegistryValueKind.DWord)
-                End If
-            Else
-                ' Disabling removes both values, which is how
-                ' GetSoftwareInformationFromRemoteComputerRegistry reports debug mode as off.
-                If rKey.GetValueNames.Contains(SnmpLogLevel) Then
-                    rKey.DeleteValue(SnmpLogLevel)
-                End If
+                If debugMode Then
+                    ' Values that already exist are left unchanged, so a level set earlier is not
+                    ' overwritten.
+                    If Not rKey.GetValueNames.Contains(SnmpLogLevel) Then
+                        rKey.SetValue(SnmpLogLevel, logLevel, Microsoft.Win32.RegistryValueKind.DWord)
+                    End If
 
-                If rKey.GetValueNames.Contains(SnmpLogType) Then
-                    rKey.DeleteValue(SnmpLogType)
-                End If
+                    If Not rKey.GetValueNames.Contains(SnmpLogType) Then
+                        rKey.SetValue(SnmpLogType, logType, Microsoft.Win32.RegistryValueKind.DWord)
+                    End If
+                Else
+                    ' Disabling removes both values, which is how
+                    ' GetSoftwareInformationFromRemoteComputerRegistry reports debug mode as off.
+                    If rKey.GetValueNames.Contains(SnmpLogLevel) Then
+                        rKey.DeleteValue(SnmpLogLevel)
+                    End If
 
-            End If
+                    If rKey.GetValueNames.Contains(SnmpLogType) Then
+                        rKey.DeleteValue(SnmpLogType)
+                    End If
+
+                End If
+            End Using
         Catch ex As Exception
             MsgBox("There was an error setting the debug mode to " & debugMode & " on " & computerName & ". " & ex.Message)
             Return False
@@ -326,11 +334,11 @@ Module ModMain
             request.Method = "GET"
             request.UseDefaultCredentials = True
 
-            Dim sr As IO.StreamReader = New IO.StreamReader(request.GetResponse().GetResponseStream())
-
-            Dim strSource As String = sr.ReadToEnd()
-            sr.Close()
-            request.GetResponse().Close()
+            Dim strSource As String
+            Using response As Net.WebResponse = request.GetResponse(),
+                  sr As IO.StreamReader = New IO.StreamReader(response.GetResponseStream())
+                strSource = sr.ReadToEnd()
+            End Using
 
             strSource = System.Text.RegularExpressions.Regex.Replace(strSource, "<!(.|\s)*?>", "")
             strSource = System.Text.RegularExpressions.Regex.Replace(strSource, "<!--(.|\s)*?-->", "")

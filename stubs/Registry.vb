@@ -19,6 +19,8 @@ Namespace Microsoft.Win32
     End Enum
 
     Friend Class RegistryKey
+        Implements IDisposable
+
         Private ReadOnly key As Global.Microsoft.Win32.RegistryKey
 
         Private Sub New(key As Global.Microsoft.Win32.RegistryKey)
@@ -72,6 +74,14 @@ Namespace Microsoft.Win32
 
         Public Sub DeleteValue(name As String)
             key.DeleteValue(name)
+        End Sub
+
+        Public Sub Close()
+            key.Close()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            key.Dispose()
         End Sub
     End Class
 End Namespace
