@@ -47,7 +47,7 @@ Partial Class Form1
         Me.lblLine = New System.Windows.Forms.Label()
         Me.txtExampleDebugMode = New System.Windows.Forms.TextBox()
         Me.txtExampleShippingVersion = New System.Windows.Forms.TextBox()
-        Me.txtExamplenstallVersion = New System.Windows.Forms.TextBox()
+        Me.txtExampleInstallVersion = New System.Windows.Forms.TextBox()
         Me.txtExampleInstallDate = New System.Windows.Forms.TextBox()
         Me.txtExampleSerialNumber = New System.Windows.Forms.TextBox()
         Me.lblHeaderDebugMode = New System.Windows.Forms.Label()
@@ -291,7 +291,7 @@ Partial Class Form1
         Me.InstallInformation.Controls.Add(Me.lblLine)
         Me.InstallInformation.Controls.Add(Me.txtExampleDebugMode)
         Me.InstallInformation.Controls.Add(Me.txtExampleShippingVersion)
-        Me.InstallInformation.Controls.Add(Me.txtExamplenstallVersion)
+        Me.InstallInformation.Controls.Add(Me.txtExampleInstallVersion)
         Me.InstallInformation.Controls.Add(Me.txtExampleInstallDate)
         Me.InstallInformation.Controls.Add(Me.txtExampleSerialNumber)
         Me.InstallInformation.Controls.Add(Me.lblHeaderDebugMode)
@@ -356,14 +356,14 @@ Partial Class Form1
         Me.txtExampleShippingVersion.TabIndex = 10
         Me.txtExampleShippingVersion.Visible = False
         '
-        'txtExamplenstallVersion
+        'txtExampleInstallVersion
         '
-        Me.txtExamplenstallVersion.Location = New System.Drawing.Point(454, 56)
-        Me.txtExamplenstallVersion.Margin = New System.Windows.Forms.Padding(3, 6, 10, 6)
-        Me.txtExamplenstallVersion.Name = "txtExamplenstallVersion"
-        Me.txtExamplenstallVersion.Size = New System.Drawing.Size(69, 20)
-        Me.txtExamplenstallVersion.TabIndex = 9
-        Me.txtExamplenstallVersion.Visible = False
+        Me.txtExampleInstallVersion.Location = New System.Drawing.Point(454, 56)
+        Me.txtExampleInstallVersion.Margin = New System.Windows.Forms.Padding(3, 6, 10, 6)
+        Me.txtExampleInstallVersion.Name = "txtExampleInstallVersion"
+        Me.txtExampleInstallVersion.Size = New System.Drawing.Size(69, 20)
+        Me.txtExampleInstallVersion.TabIndex = 9
+        Me.txtExampleInstallVersion.Visible = False
         '
         'txtExampleInstallDate
         '
@@ -924,7 +924,7 @@ Partial Class Form1
     Friend WithEvents tabConfiguration As TabControl
     Friend WithEvents InstallInformation As TabPage
     Friend WithEvents txtExampleShippingVersion As TextBox
-    Friend WithEvents txtExamplenstallVersion As TextBox
+    Friend WithEvents txtExampleInstallVersion As TextBox
     Friend WithEvents txtExampleInstallDate As TextBox
     Friend WithEvents txtExampleSerialNumber As TextBox
     Friend WithEvents lblHeaderDebugMode As Label

@@ -1,14 +1,14 @@
 Public Class Form1
     Dim snmpKeyLocation As String = "SOFTWARE\FENLANIX\Informant"
     Dim snmpServiceName As String = "SNMP"
-    Dim connectedToMacine As Boolean = False
+    Dim connectedToMachine As Boolean = False
     Dim shippingVersions As New SortedList(Of String, String)
     Dim installDirectory As String = ""
 
     Private Sub btnConnect_Click(sender As Object, e As EventArgs) Handles btnConnect.Click
         ' Resets the connection state first, so a failed attempt never leaves the tabs usable with
         ' data from an earlier machine.
-        connectedToMacine = False
+        connectedToMachine = False
         tabConfiguration.Enabled = False
         txtOSVersion.Text = ""
         txtBuildNumber.Text = ""
@@ -40,7 +40,7 @@ Public Class Form1
                 End If
 
                 ' ProductName is read first as the connectivity check. A null or blank result ends
-                ' the attempt, and since connectedToMacine is still False, Finally leaves the tabs
+                ' the attempt, and since connectedToMachine is still False, Finally leaves the tabs
                 ' disabled.
                 Dim osVersion As String = RemoteComputerRegistryRead(txtComputerName.Text.Trim, "SOFTWARE\Microsoft\Windows NT\CurrentVersion", "ProductName")
                 If Not IsNothing(osVersion) AndAlso osVersion.Trim.Length > 0 Then
@@ -87,7 +87,7 @@ Public Class Form1
 
                 ' Must be set before CreateSoftwareInformation, which returns False and shows a
                 ' message when it is not set.
-                connectedToMacine = True
+                connectedToMachine = True
 
                 If tabConfiguration.SelectedTab.Name.ToLower.Equals("installinformation") Then
                     CreateSoftwareInformation(txtComputerName.Text.Trim)
@@ -109,9 +109,9 @@ Public Class Form1
                 lblConnecting.Text = "Connection Failed."
                 lblConnecting.ForeColor = Color.Red
             Finally
-                ' The tabs are enabled only when every step up to connectedToMacine = True
+                ' The tabs are enabled only when every step up to connectedToMachine = True
                 ' succeeded.
-                If connectedToMacine Then
+                If connectedToMachine Then
                     tabConfiguration.Enabled = True
                 End If
             End Try
@@ -124,7 +124,7 @@ Public Class Form1
         Dim provider As String
 
         If txtComputerName.Text.Length > 0 Then
-            If connectedToMacine Then
+            If connectedToMachine Then
                 If IsNothing(cboInformantProvider.SelectedItem) OrElse cboInformantProvider.SelectedIndex = 0 Then
                     MsgBox("Please select a SNMP Informant Provider.")
                     Exit Sub
@@ -139,7 +139,7 @@ Public Class Form1
 
                 Refresh()
 
-                Dim configurationValues As SortedList(Of String, String) = CollectConfiguationValues()
+                Dim configurationValues As SortedList(Of String, String) = CollectConfigurationValues()
                 ' Each value is written under the selected provider's own subkey.
                 For Each key In configurationValues.Keys
                     RemoteRegistryUpdateKey(txtComputerName.Text.Trim, snmpKeyLocation & "\" & provider, key, configurationValues(key))
@@ -154,7 +154,7 @@ Public Class Form1
 
                 ' Runs only after every value and the debug setting have been written, so the
                 ' restart comes after the full set of changes.
-                RetartRemoterService(txtComputerName.Text.Trim, snmpServiceName)
+                RestartRemoteService(txtComputerName.Text.Trim, snmpServiceName)
 
                 lblStatus.Text = "Configuration Complete!"
                 btnSaveRestartService.Enabled = True
@@ -265,7 +265,7 @@ Public Class Form1
     ''' before using the tabs.
     ''' </summary>
     Private Sub txtComputerName_TextChanged(sender As Object, e As EventArgs) Handles txtComputerName.TextChanged
-        connectedToMacine = False
+        connectedToMachine = False
         tabConfiguration.Enabled = False
         lblConnecting.Visible = False
     End Sub
@@ -275,13 +275,13 @@ Public Class Form1
         ' registry at that moment.
         If tabConfiguration.SelectedTab.Name.ToLower.Equals("installinformation") Then
             ClearAllSoftwareInformation()
-            If connectedToMacine Then
+            If connectedToMachine Then
                 CreateSoftwareInformation(txtComputerName.Text.Trim)
             Else
                 MsgBox("Please connect to the machine.")
             End If
         ElseIf tabConfiguration.SelectedTab.Name.ToLower.Equals("configuration") Then
-            If connectedToMacine Then
+            If connectedToMachine Then
                 ' The provider list is reloaded on every visit to this tab. Index 0 is a
                 ' placeholder entry, not a provider.
                 Dim providers() As String = RemoteComputerRegistrySubkeys(txtComputerName.Text.Trim, snmpKeyLocation)
@@ -298,7 +298,7 @@ Public Class Form1
     End Sub
 
     Private Sub cboInformantProvider_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboInformantProvider.SelectedIndexChanged
-        ' These values are never shown as editable fields. Because CollectConfiguationValues reads
+        ' These values are never shown as editable fields. Because CollectConfigurationValues reads
         ' only the visible fields, saving never writes them directly.
         Dim defaultConfigurationKeys As New List(Of String) From {"(Default)", "Version", "Serial Number", "SnmpLogLevel", "SnmpLogType"}
         Dim provider As String = cboInformantProvider.SelectedItem.ToString
@@ -392,7 +392,7 @@ Public Class Form1
     ''' 20-pixel boxes, row one is at 58 and row two at 93.
     ''' </summary>
     Public Function CreateSoftwareInformation(computerName As String)
-        If connectedToMacine Then
+        If connectedToMachine Then
             Try
                 Dim providers = RemoteComputerRegistrySubkeys(txtComputerName.Text.Trim, snmpKeyLocation)
                 Dim serialNumber As String = ""
@@ -435,7 +435,7 @@ Public Class Form1
                         Dim txtInstallVersion As New TextBox
                         txtInstallVersion.Name = "InstallDate" & locationCount
                         txtInstallVersion.Location = New Point(lblHeaderInstallVersion.Location.X, newControlLocationY)
-                        txtInstallVersion.Width = txtExamplenstallVersion.Width
+                        txtInstallVersion.Width = txtExampleInstallVersion.Width
                         txtInstallVersion.Text = installVersion
                         InstallInformation.Controls.Add(txtInstallVersion)
 
@@ -486,7 +486,7 @@ Public Class Form1
     ''' The label and the text box must both be visible. If two labels have the same text,
     ''' SortedList.Add throws. The catch then returns only the pairs added before the duplicate.
     ''' </summary>
-    Public Function CollectConfiguationValues() As SortedList(Of String, String)
+    Public Function CollectConfigurationValues() As SortedList(Of String, String)
         Dim configValues As New SortedList(Of String, String)
 
         Try

@@ -270,7 +270,7 @@ Module ModMain
     ''' <summary>
     ''' Returns the empty string in every case; outcomes are reported only through message boxes.
     ''' </summary>
-    Public Function RetartRemoterService(ByVal computerName As String, ByVal serviceName As String) As String
+    Public Function RestartRemoteService(ByVal computerName As String, ByVal serviceName As String) As String
         Dim statusString As String = ""
         Dim timeoutMinutes As Integer = 120
         Dim serviceExists As Boolean = False
