@@ -400,9 +400,9 @@ Public Class Form1
                 Dim installVersion As String = ""
                 Dim debugMode As String = ""
 
-                Dim textBoxHeight As Integer = 15
+                Dim rowSpacing As Integer = 15
                 Dim locationCount As Integer = 0
-                Dim newControlLocationY As Integer = lblLine.Location.Y + textBoxHeight
+                Dim newControlLocationY As Integer = lblLine.Location.Y + rowSpacing
                 For Each provider In providers
                     If GetSoftwareInformationFromRemoteComputerRegistry(txtComputerName.Text.Trim, snmpKeyLocation & "\" & provider, serialNumber, installVersion, installDate, debugMode) Then
                         Dim txtProvider As New TextBox
@@ -433,7 +433,7 @@ Public Class Form1
                         InstallInformation.Controls.Add(txtInstallDate)
 
                         Dim txtInstallVersion As New TextBox
-                        txtInstallVersion.Name = "InstallDate" & locationCount
+                        txtInstallVersion.Name = "InstallVersion" & locationCount
                         txtInstallVersion.Location = New Point(lblHeaderInstallVersion.Location.X, newControlLocationY)
                         txtInstallVersion.Width = txtExampleInstallVersion.Width
                         txtInstallVersion.Text = installVersion
@@ -454,7 +454,7 @@ Public Class Form1
                         End If
 
                         Dim txtDebugMode As New TextBox
-                        txtDebugMode.Name = "DebigMode" & locationCount
+                        txtDebugMode.Name = "DebugMode" & locationCount
                         txtDebugMode.Location = New Point(lblHeaderDebugMode.Location.X, newControlLocationY)
                         txtDebugMode.Width = txtExampleDebugMode.Width
                         txtDebugMode.Text = debugMode
@@ -466,7 +466,7 @@ Public Class Form1
                             txtDebugMode.BackColor = Color.Khaki
                         End If
 
-                        newControlLocationY = newControlLocationY + textBoxHeight + txtProvider.Height
+                        newControlLocationY = newControlLocationY + rowSpacing + txtProvider.Height
                     End If
                 Next
             Catch ex As Exception

@@ -272,7 +272,7 @@ Module ModMain
     ''' </summary>
     Public Function RestartRemoteService(ByVal computerName As String, ByVal serviceName As String) As String
         Dim statusString As String = ""
-        Dim timeoutMinutes As Integer = 120
+        Dim remainingTries As Integer = 120
         Dim serviceExists As Boolean = False
 
         Try
@@ -303,8 +303,8 @@ Module ModMain
                             Return statusString
                         End If
 
-                        timeoutMinutes -= 1
-                    Loop While (timeoutMinutes > 0)
+                        remainingTries -= 1
+                    Loop While (remainingTries > 0)
 
                     MsgBox("The " & serviceName & " service on the machine " & computerName & " as taken a long time to respond. Please try again.")
                 Else
@@ -351,28 +351,28 @@ Module ModMain
             strSource = strSource.Replace(vbTab, "")
 
             Dim strArray() As [Char] = New Char() {ControlChars.Cr}
-            Dim finalString As List(Of String) = strSource.Split(strArray, StringSplitOptions.RemoveEmptyEntries).ToList
+            Dim lines As List(Of String) = strSource.Split(strArray, StringSplitOptions.RemoveEmptyEntries).ToList
 
-            Dim shippingInfo As String = ""
-            Dim maxVersion As String = ""
+            Dim provider As String = ""
+            Dim version As String = ""
 
-            For Each line In finalString
+            For Each line In lines
                 If System.Text.RegularExpressions.Regex.IsMatch(line, strFilter) Then
-                    shippingInfo = (System.Text.RegularExpressions.Regex.Match(line, strKey)).Groups(1).Value
-                    maxVersion = (System.Text.RegularExpressions.Regex.Match(line, strFilter)).Groups(1).Value
-                    If Not IsNothing(shippingInfo) AndAlso shippingInfo.Length > 0 Then
-                        If Not IsNothing(maxVersion) AndAlso maxVersion.Length > 0 Then
+                    provider = (System.Text.RegularExpressions.Regex.Match(line, strKey)).Groups(1).Value
+                    version = (System.Text.RegularExpressions.Regex.Match(line, strFilter)).Groups(1).Value
+                    If Not IsNothing(provider) AndAlso provider.Length > 0 Then
+                        If Not IsNothing(version) AndAlso version.Length > 0 Then
                             ' Keys are lowercased, and the first version listed for a key wins.
-                            If Not versionList.ContainsKey(shippingInfo.ToLower) Then
-                                versionList.Add(shippingInfo.ToLower, maxVersion)
+                            If Not versionList.ContainsKey(provider.ToLower) Then
+                                versionList.Add(provider.ToLower, version)
                             End If
                         End If
                     End If
 
                 End If
 
-                shippingInfo = ""
-                maxVersion = ""
+                provider = ""
+                version = ""
             Next
         Catch ex As Exception
 
