@@ -252,14 +252,11 @@ Module ModMain
     Public Function GetServiceState(ByVal computerName As String, ByVal serviceName As String) As String
         Dim statusString As String = ""
         Try
-            Using sc As New ServiceProcess.ServiceController()
-                sc.MachineName = computerName
-                For Each scTemp As ServiceProcess.ServiceController In ServiceProcess.ServiceController.GetServices(computerName)
-                    If scTemp.ServiceName.ToLower.Equals(serviceName.ToLower) Then
-                        statusString = scTemp.Status.ToString
-                    End If
-                Next
-            End Using
+            For Each scTemp As ServiceProcess.ServiceController In ServiceProcess.ServiceController.GetServices(computerName)
+                If scTemp.ServiceName.ToLower.Equals(serviceName.ToLower) Then
+                    statusString = scTemp.Status.ToString
+                End If
+            Next
         Catch ex As Exception
             MsgBox("There was an error getting the status of the service " & serviceName & " on " & computerName & ". " & ex.Message)
         End Try
@@ -350,7 +347,7 @@ Module ModMain
             strSource = strSource.Replace(vbTab & " &", "")
             strSource = strSource.Replace(vbTab, "")
 
-            Dim strArray() As [Char] = New Char() {ControlChars.Cr}
+            Dim strArray() As Char = {ControlChars.Cr}
             Dim lines As List(Of String) = strSource.Split(strArray, StringSplitOptions.RemoveEmptyEntries).ToList
 
             Dim provider As String = ""
@@ -358,8 +355,8 @@ Module ModMain
 
             For Each line In lines
                 If System.Text.RegularExpressions.Regex.IsMatch(line, strFilter) Then
-                    provider = (System.Text.RegularExpressions.Regex.Match(line, strKey)).Groups(1).Value
-                    version = (System.Text.RegularExpressions.Regex.Match(line, strFilter)).Groups(1).Value
+                    provider = System.Text.RegularExpressions.Regex.Match(line, strKey).Groups(1).Value
+                    version = System.Text.RegularExpressions.Regex.Match(line, strFilter).Groups(1).Value
                     If Not IsNothing(provider) AndAlso provider.Length > 0 Then
                         If Not IsNothing(version) AndAlso version.Length > 0 Then
                             ' Keys are lowercased, and the first version listed for a key wins.

@@ -8,9 +8,7 @@ Public Class frmAbout
     Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         ' Failures to launch the browser are ignored, so the click simply does nothing.
         Try
-            Dim sProcess As System.Diagnostics.Process
-
-            sProcess = System.Diagnostics.Process.Start("https://www.netprobe.example")
+            System.Diagnostics.Process.Start("https://www.netprobe.example")
         Catch ex As Exception
 
         End Try
@@ -18,9 +16,7 @@ Public Class frmAbout
 
     Private Sub LinkLabel3_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         Try
-            Dim sProcess As System.Diagnostics.Process
-
-            sProcess = System.Diagnostics.Process.Start("http://www.northwind-labs.example")
+            System.Diagnostics.Process.Start("http://www.northwind-labs.example")
         Catch ex As Exception
 
         End Try
